@@ -16,7 +16,7 @@ Public Class Form1
                 precnt = 0
                 Timer2.Start()
             Else
-                sync()
+                ShowMissingFilesError()
             End If
         Else
 
@@ -25,7 +25,7 @@ Public Class Form1
     ''' <summary>
     ''' End terminates the whole process at once, so no later timer tick runs.
     ''' </summary>
-    Public Sub sync()
+    Public Sub ShowMissingFilesError()
         MsgBox("Some files/folders are missing that are needed to run Magic Dock Correctly, Try reinstalling this application to fix this problem", MsgBoxStyle.Critical, "Error")
         End
     End Sub
@@ -49,7 +49,7 @@ Public Class Form1
                 Process.Start("mgck_dck.exe")
                 Timer3.Start()
             Else
-                sync()
+                ShowMissingFilesError()
             End If
         End If
     End Sub
