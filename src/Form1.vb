@@ -3,17 +3,17 @@ Public Class Form1
     ''' Progress counter shared by all three timers; each phase resets it to 0 before starting the
     ''' next.
     ''' </summary>
-    Dim precnt As String
+    Dim percent As String
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
-        Label2.Text = "Checking files/settings..." + precnt + "%"
-        precnt = precnt + 1
+        Label2.Text = "Checking files/settings..." + percent + "%"
+        percent = percent + 1
         ' The label shows the value before the increment, so 99% is the last shown; the hundredth
         ' tick runs the check.
-        If precnt = 100 Then
+        If percent = 100 Then
             Timer1.Stop()
             ' Relative path, resolved against the current working directory.
             If My.Computer.FileSystem.FileExists("mgck_dck.exe") = True Then
-                precnt = 0
+                percent = 0
                 Timer2.Start()
             Else
                 ShowMissingFilesError()
@@ -34,17 +34,17 @@ Public Class Form1
     ''' before exit.
     ''' </summary>
     Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        precnt = 0
+        percent = 0
         Timer1.Start()
     End Sub
 
     Private Sub Timer2_Tick(sender As System.Object, e As System.EventArgs) Handles Timer2.Tick
-        Label2.Text = "Loading items..." + precnt + "%"
-        precnt = precnt + 1
-        If precnt = 100 Then
+        Label2.Text = "Loading items..." + percent + "%"
+        percent = percent + 1
+        If percent = 100 Then
             Timer2.Stop()
             If My.Computer.FileSystem.FileExists("itemlist.conf") = True Then
-                precnt = 0
+                percent = 0
                 ' The dock runs as a separate process, so the End in Timer3 does not close it.
                 Process.Start("mgck_dck.exe")
                 Timer3.Start()
@@ -55,9 +55,9 @@ Public Class Form1
     End Sub
 
     Private Sub Timer3_Tick(sender As System.Object, e As System.EventArgs) Handles Timer3.Tick
-        Label2.Text = "Loading interface..." + precnt + "%"
-        precnt = precnt + 1
-        If precnt = 100 Then
+        Label2.Text = "Loading interface..." + percent + "%"
+        percent = percent + 1
+        If percent = 100 Then
             Timer3.Stop()
             End
         End If
